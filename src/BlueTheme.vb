@@ -20,14 +20,10 @@ Public Class [BlueTheme]
         End If
     End Sub
 
-    Protected Overrides Property AppRelativeTemplateSourceDirectory() As String
+    Protected Overrides ReadOnly Property AppRelativeTemplateSourceDirectory() As String
         Get
-            ' The setter ignores assignments, so this fixed path is always returned.
             Return "/maxblox/App_Themes/BlueTheme/"
         End Get
-        Set
-            'Do nothing
-        End Set
     End Property
 
     Protected Overrides ReadOnly Property ControlSkins() As System.Collections.IDictionary
