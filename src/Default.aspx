@@ -1,0 +1,2 @@
+<%@ Page Theme="BlueTheme" %>
+<html><head runat="server"><title>Blue</title></head><body>Blue</body></html>
